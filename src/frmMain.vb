@@ -239,7 +239,7 @@ Partial Public Class frmMain
             If Asc(Mid(Text, intCount, 1)) < 128 Then
                 strTemp = Asc(Mid(Text, intCount, 1)) + 128
 
-            ElseIf Asc(Mid(Text, intCount, 1)) > 128 Then
+            ElseIf Asc(Mid(Text, intCount, 1)) >= 128 Then
                 strTemp = Asc(Mid(Text, intCount, 1)) - 128
 
             End If
