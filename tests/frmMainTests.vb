@@ -110,4 +110,28 @@ Public Class frmMainTests
         Assert.Equal({"Registration Code"}, Answered(Main.itmRegister, ""))
         Assert.Equal("", File.ReadAllText(KeyFile))
     End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheBoxAndOKClosesIt()
+        Main.itmAbout.PerformClick()
+        Dim about = Application.OpenForms.OfType(Of frmAbout)().Single()
+        Assert.Equal("Secret Agent XP", about.lblTitle.Text)
+        Assert.Contains("All Rights Reserved.", about.lblCopyright.Text)
+        about.btnOK.PerformClick()
+        Assert.True(about.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub SupportHandsItsAddressToTheBrowser()
+        Dim stubs = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
+        Dim log = Path.Combine(stubs, "Internet Explorer", "iexplore.log")
+        File.Delete(log)
+        Environment.SetEnvironmentVariable("ProgramFiles", stubs)
+        Main.itmSupport.PerformClick()
+        For wait = 1 To 100
+            If File.Exists(log) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal("http://www.belmemex.net/secretagentxp", File.ReadAllText(log).TrimEnd())
+    End Sub
 End Class
