@@ -200,7 +200,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         SaveFileDialog.FileName = Filename
-        SaveFileDialog.ShowDialog()
+        If SaveFileDialog.ShowDialog() = DialogResult.Cancel Then Exit Function
         If SaveFileDialog.FileName = "" Then
             Exit Function
         Else

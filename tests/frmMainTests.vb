@@ -75,6 +75,10 @@ Public Class frmMainTests
         Assert.Equal({Nag, "Open Text File"}, Answered(Main.itmSave, "", name))
         Assert.Equal("first" & vbCrLf & "second", File.ReadAllText(name))
         Assert.Equal(name, Main.sBarMain.Text)
+        ' Save again, cancelled: the file keeps what was saved
+        Main.txtMain.Text = "changed"
+        Assert.Equal({Nag, "Open Text File"}, Answered(Main.itmSave, "", Nothing))
+        Assert.Equal("first" & vbCrLf & "second", File.ReadAllText(name))
     End Sub
 
     <Fact>
