@@ -178,9 +178,13 @@ Partial Public Class frmMain
         If OpenFileDialog.FileName = "" Then
             Exit Function
         Else
+            FileOpen(1, OpenFileDialog.FileName, OpenMode.Input)
+            If Err.Number <> 0 Then
+                MessageBox.Show(Err.Description, "Open Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Function
+            End If
             Filename = OpenFileDialog.FileName
             sBarMain.Text = Filename
-            FileOpen(1, Filename, OpenMode.Input)
             InputString = LineInput(1)
             Do While Not EOF(1)
                 LineFromFile = LineInput(1)
@@ -204,9 +208,13 @@ Partial Public Class frmMain
         If SaveFileDialog.FileName = "" Then
             Exit Function
         Else
+            FileOpen(2, SaveFileDialog.FileName, OpenMode.Output, OpenAccess.Write)
+            If Err.Number <> 0 Then
+                MessageBox.Show(Err.Description, "Save Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Function
+            End If
             Filename = SaveFileDialog.FileName
             sBarMain.Text = Filename
-            FileOpen(2, Filename, OpenMode.Output, OpenAccess.Write)
             Print(2, txtMain.Text)
             FileClose(2)
         End If

@@ -69,6 +69,18 @@ Public Class frmMainTests
     End Sub
 
     <Fact>
+    Public Sub OpenOfALockedFileSaysSoAndKeepsTheText()
+        Dim name = Path.Combine(Drive, "locked.txt")
+        File.WriteAllText(name, "locked")
+        Main.txtMain.Text = "kept"
+        Using lock As New FileStream(name, FileMode.Open, FileAccess.Read, FileShare.None)
+            Assert.Equal({Nag, "Open Text File", "Open Failed"}, Answered(Main.itmOpen, "", name, ""))
+        End Using
+        Assert.Equal("kept", Main.txtMain.Text)
+        Assert.Equal("-- Untitled --", Main.sBarMain.Text)
+    End Sub
+
+    <Fact>
     Public Sub SaveWritesTheText()
         Dim name = Path.Combine(Drive, "saved.txt")
         Main.txtMain.Text = "first" & vbCrLf & "second"
@@ -79,6 +91,12 @@ Public Class frmMainTests
         Main.txtMain.Text = "changed"
         Assert.Equal({Nag, "Open Text File"}, Answered(Main.itmSave, "", Nothing))
         Assert.Equal("first" & vbCrLf & "second", File.ReadAllText(name))
+    End Sub
+
+    <Fact>
+    Public Sub SaveToAReadOnlyFolderSaysSo()
+        Assert.Equal({Nag, "Open Text File", "Save Failed"}, Answered(Main.itmSave, "", "/proc/saved.txt", ""))
+        Assert.Equal("-- Untitled --", Main.sBarMain.Text)
     End Sub
 
     <Fact>
