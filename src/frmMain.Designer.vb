@@ -22,7 +22,7 @@ Partial Class frmMain
     Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
     Friend WithEvents itmSave As System.Windows.Forms.MenuItem
     Friend WithEvents itmExit As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents itmSeparator As System.Windows.Forms.MenuItem
     Friend WithEvents txtMain As System.Windows.Forms.TextBox
     Friend WithEvents sBarMain As System.Windows.Forms.StatusBar
     Friend WithEvents mnuEncryption As System.Windows.Forms.MenuItem
@@ -39,7 +39,7 @@ Partial Class frmMain
     Friend WithEvents pboxOpen As System.Windows.Forms.PictureBox
     Friend WithEvents pboxSave As System.Windows.Forms.PictureBox
     Friend WithEvents pboxCrypt As System.Windows.Forms.PictureBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblEncrypt As System.Windows.Forms.Label
     Friend WithEvents lblNew As System.Windows.Forms.Label
     Friend WithEvents lblOpen As System.Windows.Forms.Label
     Friend WithEvents lblSave As System.Windows.Forms.Label
@@ -51,7 +51,7 @@ Partial Class frmMain
         Me.itmNew = New System.Windows.Forms.MenuItem
         Me.itmOpen = New System.Windows.Forms.MenuItem
         Me.itmSave = New System.Windows.Forms.MenuItem
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem
+        Me.itmSeparator = New System.Windows.Forms.MenuItem
         Me.itmExit = New System.Windows.Forms.MenuItem
         Me.mnuEncryption = New System.Windows.Forms.MenuItem
         Me.mnuHelp = New System.Windows.Forms.MenuItem
@@ -66,7 +66,7 @@ Partial Class frmMain
         Me.pboxSave = New System.Windows.Forms.PictureBox
         Me.lblSave = New System.Windows.Forms.Label
         Me.pboxCrypt = New System.Windows.Forms.PictureBox
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.lblEncrypt = New System.Windows.Forms.Label
         Me.pboxSupport = New System.Windows.Forms.PictureBox
         Me.lblSupport = New System.Windows.Forms.Label
         Me.pboxExit = New System.Windows.Forms.PictureBox
@@ -82,7 +82,7 @@ Partial Class frmMain
         '
         'mnuFile
         '
-        Me.mnuFile.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.itmNew, Me.itmOpen, Me.itmSave, Me.MenuItem3, Me.itmExit})
+        Me.mnuFile.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.itmNew, Me.itmOpen, Me.itmSave, Me.itmSeparator, Me.itmExit})
         '
         'mnuHelp
         '
@@ -91,7 +91,7 @@ Partial Class frmMain
         Me.itmNew.Text = "New"
         Me.itmOpen.Text = "Open"
         Me.itmSave.Text = "Save"
-        Me.MenuItem3.Text = "-"
+        Me.itmSeparator.Text = "-"
         Me.itmExit.Text = "Exit"
         Me.mnuEncryption.Text = "Encryption"
         Me.mnuHelp.Text = "Help"
@@ -101,7 +101,7 @@ Partial Class frmMain
         '
         'pnlBar
         '
-        Me.pnlBar.Controls.AddRange(New System.Windows.Forms.Control() {Me.pboxFile, Me.lblNew, Me.pboxOpen, Me.lblOpen, Me.pboxSave, Me.lblSave, Me.pboxCrypt, Me.Label1, Me.pboxSupport, Me.lblSupport, Me.pboxExit, Me.lblExit})
+        Me.pnlBar.Controls.AddRange(New System.Windows.Forms.Control() {Me.pboxFile, Me.lblNew, Me.pboxOpen, Me.lblOpen, Me.pboxSave, Me.lblSave, Me.pboxCrypt, Me.lblEncrypt, Me.pboxSupport, Me.lblSupport, Me.pboxExit, Me.lblExit})
         Me.pnlBar.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlBar.Size = New System.Drawing.Size(416, 64)
         '
@@ -150,12 +150,12 @@ Partial Class frmMain
         Me.pboxCrypt.Location = New System.Drawing.Point(184, 4)
         Me.pboxCrypt.Size = New System.Drawing.Size(40, 40)
         '
-        'Label1
+        'lblEncrypt
         '
-        Me.Label1.Location = New System.Drawing.Point(176, 44)
-        Me.Label1.Size = New System.Drawing.Size(56, 16)
-        Me.Label1.Text = "Encrypt"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblEncrypt.Location = New System.Drawing.Point(176, 44)
+        Me.lblEncrypt.Size = New System.Drawing.Size(56, 16)
+        Me.lblEncrypt.Text = "Encrypt"
+        Me.lblEncrypt.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'pboxSupport
         '
