@@ -240,19 +240,19 @@ Partial Public Class frmMain
     Public Function SimpleCrypt(ByVal Text As String) As String
 
         Dim intCount As Integer
-        Dim strTemp As String
+        Dim intCode As Integer
 
         For intCount = 1 To Len(Text)
 
             If Asc(Mid(Text, intCount, 1)) < 128 Then
-                strTemp = Asc(Mid(Text, intCount, 1)) + 128
+                intCode = Asc(Mid(Text, intCount, 1)) + 128
 
             ElseIf Asc(Mid(Text, intCount, 1)) >= 128 Then
-                strTemp = Asc(Mid(Text, intCount, 1)) - 128
+                intCode = Asc(Mid(Text, intCount, 1)) - 128
 
             End If
 
-            Mid(Text, intCount, 1) = Chr(strTemp)
+            Mid(Text, intCount, 1) = Chr(intCode)
 
         Next
 
